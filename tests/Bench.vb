@@ -28,7 +28,7 @@ Friend Class Bench
             For Each fileName As ComboBox In box.Controls.OfType(Of ComboBox)()
                 If fileName.DropDownStyle = ComboBoxStyle.DropDown Then fileName.Text = FileToOpen
             Next
-            CType(box.AcceptButton, Button).PerformClick()
+            box.BeginInvoke(New Action(AddressOf CType(box.AcceptButton, Button).PerformClick))
         Next
     End Sub
 
