@@ -212,6 +212,9 @@ Public Class ItmeEmpInfo
         ' stored row.
         DataGrid1.DataSource = tableItem
         con.Close()
+        butGridSave.Enabled = True
+        butGridUpdate.Enabled = True
+        butGridRemove.Enabled = True
     End Sub
 
     Private Sub combItemCode_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles combItemCode.SelectedIndexChanged
@@ -473,7 +476,6 @@ Public Class ItmeEmpInfo
 
         cmd.Parameters.Add("newIName", OleDbType.VarChar, 25, "ItemName")
         cmd.Parameters.Add("newSPrice", OleDbType.Currency, 10, "SellPrice")
-        cmd.Parameters.Add("newIPicture", OleDbType.Binary, 50, "Picture")
 
         cmd.Parameters.Add("oldICode", OleDbType.VarChar, 10, "ItemCode")
         cmd.Parameters(2).SourceVersion = DataRowVersion.Original
@@ -819,6 +821,9 @@ Public Class ItmeEmpInfo
         da.Fill(tableEmp)
         DataGrid2.DataSource = tableEmp
         con.Close()
+        butGridEmpSave.Enabled = True
+        butGridEmpUpdate.Enabled = True
+        butGridEmpRemove.Enabled = True
     End Sub
 
 
@@ -863,6 +868,62 @@ Public Class ItmeEmpInfo
 
         tableEmp = DataGrid2.DataSource
 
+        con.Open()
+        da.Update(tableEmp)
+        con.Close()
+
+    End Sub
+
+    Private Sub butGridEmpUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butGridEmpUpdate.Click
+
+        strCon = "Provider=Microsoft.Jet.OLEDB.4.0;"
+        strCon &= "Data Source=Item.mdb"
+
+        strSQL = "UPDATE Employee " _
+        & " SET  " _
+        & "EmployeeName = ?, " _
+        & " Mobile = ?, " _
+        & " Address = ?, " _
+        & " Salary = ?, " _
+        & " JoinDate = ? " _
+        & " WHERE " _
+        & " EmployeeID = ? " _
+        & " AND EmployeeName = ? " _
+        & " AND Mobile = ?" _
+        & "  AND Address = ?" _
+        & "  AND Salary = ?" _
+        & "  AND JoinDate = ?"
+
+        con = New OleDbConnection(strCon)
+        cmd = New OleDbCommand(strSQL, con)
+
+        cmd.Parameters.Add("newEName", OleDbType.VarChar, 25, "EmployeeName")
+        cmd.Parameters.Add("newEMobile", OleDbType.VarChar, 11, "Mobile")
+        cmd.Parameters.Add("newEAddress", OleDbType.VarChar, 80, "Address")
+        cmd.Parameters.Add("newESalary", OleDbType.Currency, 10, "Salary")
+        cmd.Parameters.Add("newEJoinDate", OleDbType.Date, 8, "JoinDate")
+
+        cmd.Parameters.Add("oldEID", OleDbType.VarChar, 10, "EmployeeID")
+        cmd.Parameters(5).SourceVersion = DataRowVersion.Original
+
+        cmd.Parameters.Add("oldEName", OleDbType.VarChar, 25, "EmployeeName")
+        cmd.Parameters(6).SourceVersion = DataRowVersion.Original
+
+        cmd.Parameters.Add("oldEMobile", OleDbType.VarChar, 11, "Mobile")
+        cmd.Parameters(7).SourceVersion = DataRowVersion.Original
+
+        cmd.Parameters.Add("oldEAddress", OleDbType.VarChar, 80, "Address")
+        cmd.Parameters(8).SourceVersion = DataRowVersion.Original
+
+        cmd.Parameters.Add("oldESalary", OleDbType.Currency, 10, "Salary")
+        cmd.Parameters(9).SourceVersion = DataRowVersion.Original
+
+        cmd.Parameters.Add("oldEJoinDate", OleDbType.Date, 8, "JoinDate")
+        cmd.Parameters(10).SourceVersion = DataRowVersion.Original
+
+        da = New OleDbDataAdapter
+        da.UpdateCommand = cmd
+        tableEmp = DataGrid2.DataSource
         con.Open()
         da.Update(tableEmp)
         con.Close()

@@ -1,6 +1,6 @@
 Public Class EmployeeTests
     ''' <summary>Fills the employee fields and clicks SAVE.</summary>
-    Private Shared Sub Save(ByVal bench As Bench, ByVal id As String, ByVal name As String, Optional ByVal salary As String = "2500")
+    Friend Shared Sub Save(ByVal bench As Bench, ByVal id As String, ByVal name As String, Optional ByVal salary As String = "2500")
         bench.Form.combEmployeeID.Text = id
         bench.Form.txtEmployeeName.Text = name
         bench.Form.txtMobile.Text = "07700900123"

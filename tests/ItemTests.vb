@@ -1,6 +1,6 @@
 Public Class ItemTests
     ''' <summary>Fills the item fields, gives a picture when asked, and clicks SAVE.</summary>
-    Private Shared Sub Save(ByVal bench As Bench, ByVal code As String, ByVal name As String, ByVal price As String, _
+    Friend Shared Sub Save(ByVal bench As Bench, ByVal code As String, ByVal name As String, ByVal price As String, _
                             Optional ByVal withPicture As Boolean = True)
         bench.Form.combItemCode.Text = code
         bench.Form.txtItemName.Text = name
