@@ -8,7 +8,6 @@ Namespace Global.System.Data.OleDb
         [Integer] = 3
         Currency = 6
         [Date] = 7
-        Binary = 128
         VarChar = 200
         VarBinary = 204
     End Enum
