@@ -242,9 +242,8 @@ Public Class ItmeEmpInfo
                 Dim strIName As String = dr.GetString(1)
                 txtItemName.Text = strIName
 
-                ' Under Option Strict Off this narrowing uses CInt rounding, which rounds halves
-                ' to even. So 12.50 displays as 12 and 13.50 as 14.
-                Dim intSPrice As Integer = dr.GetDecimal(2)
+                ' The price is shown as stored, cents included, so Update writes it back unchanged.
+                Dim intSPrice As Decimal = dr.GetDecimal(2)
                 txtSellPrice.Text = intSPrice
 
                 ' pictureBox Code here
@@ -389,7 +388,7 @@ Public Class ItmeEmpInfo
             combItemCode.Text = ""
             txtItemName.Text = ""
             txtSellPrice.Text = ""
-            PictureBox1.CreateGraphics.Clear(System.Drawing.Color.Gainsboro)
+            PictureBox1.Image = Nothing
             MsgBox("Remove Successfull")
         Catch ex As OleDbException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
@@ -438,7 +437,13 @@ Public Class ItmeEmpInfo
         con.Open()
         ' The connection is opened before Update, so the adapter keeps it open for all rows. The
         ' adapter leaves it in the state it found it.
-        da.Update(tableItem)
+        Try
+            da.Update(tableItem)
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
         con.Close()
     End Sub
 
@@ -449,7 +454,7 @@ Public Class ItmeEmpInfo
         combItemCode.Text = ""
         txtItemName.Text = ""
         txtSellPrice.Text = ""
-        PictureBox1.CreateGraphics.Clear(System.Drawing.Color.Gainsboro)
+        PictureBox1.Image = Nothing
     End Sub
 
     Private Sub butCII_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCII.Click
@@ -493,7 +498,13 @@ Public Class ItmeEmpInfo
         da.UpdateCommand = cmd
         tableItem = DataGrid1.DataSource
         con.Open()
-        da.Update(tableItem)
+        Try
+            da.Update(tableItem)
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
         con.Close()
 
     End Sub
@@ -522,14 +533,20 @@ Public Class ItmeEmpInfo
         cmd.Parameters.Add("oldSPrice", OleDbType.Currency, 10, "SellPrice")
         cmd.Parameters(2).SourceVersion = DataRowVersion.Original
 
-        cmd.Parameters.Add("oldIPicture", OleDbType.VarBinary, 204, "Picture")
+        cmd.Parameters.Add("oldIPicture", OleDbType.VarBinary, 0, "Picture")
         cmd.Parameters(3).SourceVersion = DataRowVersion.Original
 
         da = New OleDbDataAdapter
         da.DeleteCommand = cmd
         tableItem = DataGrid1.DataSource
         con.Open()
-        da.Update(tableItem)
+        Try
+            da.Update(tableItem)
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
         con.Close()
 
     End Sub
@@ -555,9 +572,9 @@ Public Class ItmeEmpInfo
         Dim strEAddress As String = Me.txtAddress.Text
 
         Dim strESalary As String = Me.txtSalary.Text
-        ' The text is converted to Date here, outside the Try block below, using the current
-        ' culture's date format.
-        Dim strEJoinDate As Date = Me.txtJoinDate.Text
+        ' The text is converted to Date when the command runs, inside the Try block below, using
+        ' the current culture's date format.
+        Dim strEJoinDate As String = Me.txtJoinDate.Text
 
         strCon = "Provider=Microsoft.Jet.OLEDB.4.0;"
         strCon &= "Data Source=Item.mdb"
@@ -668,26 +685,31 @@ Public Class ItmeEmpInfo
 
         ' If no row matches, the fields keep their previous text, but the buttons still switch to
         ' Update and Remove.
-        If dr.Read Then
-            ' Ordinals 1 to 5 follow the SELECT list order: name, mobile, address, salary, join
-            ' date.
-            Dim strEName As String = dr.GetString(1)
-            txtEmployeeName.Text = strEName
+        Try
+            If dr.Read Then
+                ' Ordinals 1 to 5 follow the SELECT list order: name, mobile, address, salary, join
+                ' date.
+                Dim strEName As String = dr.GetString(1)
+                txtEmployeeName.Text = strEName
 
-            Dim strEMobile As String = dr.GetString(2)
-            txtMobile.Text = strEMobile
+                Dim strEMobile As String = dr.GetString(2)
+                txtMobile.Text = strEMobile
 
-            Dim strEAddress As String = dr.GetString(3)
-            txtAddress.Text = strEAddress
+                Dim strEAddress As String = dr.GetString(3)
+                txtAddress.Text = strEAddress
 
-            ' The salary goes through the same Integer rounding as the item price: 2500.50 shows
-            ' as 2500 and 2501.50 as 2502.
-            Dim intESalary As Integer = dr.GetValue(4)
-            txtSalary.Text = intESalary
+                ' The salary is shown as stored, cents included, as the item price is.
+                Dim intESalary As Decimal = dr.GetValue(4)
+                txtSalary.Text = intESalary
 
-            Dim strEJoinDate As Date = dr.GetDateTime(5)
-            txtJoinDate.Text = strEJoinDate
-        End If
+                Dim strEJoinDate As Date = dr.GetDateTime(5)
+                txtJoinDate.Text = strEJoinDate
+            End If
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
 
         dr.Close()
         cmd.Dispose()
@@ -705,8 +727,8 @@ Public Class ItmeEmpInfo
         Dim strEName As String = Me.txtEmployeeName.Text
         Dim strEMobile As String = Me.txtMobile.Text
         Dim strEAddress As String = Me.txtAddress.Text
-        Dim strESalary As Integer = Me.txtSalary.Text
-        Dim strEJoinDate As Date = Me.txtJoinDate.Text
+        Dim strESalary As String = Me.txtSalary.Text
+        Dim strEJoinDate As String = Me.txtJoinDate.Text
 
         strCon = "Provider=Microsoft.Jet.OLEDB.4.0;"
         strCon &= "Data Source=Item.mdb"
@@ -869,7 +891,13 @@ Public Class ItmeEmpInfo
         tableEmp = DataGrid2.DataSource
 
         con.Open()
-        da.Update(tableEmp)
+        Try
+            da.Update(tableEmp)
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
         con.Close()
 
     End Sub
@@ -925,7 +953,13 @@ Public Class ItmeEmpInfo
         da.UpdateCommand = cmd
         tableEmp = DataGrid2.DataSource
         con.Open()
-        da.Update(tableEmp)
+        Try
+            da.Update(tableEmp)
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
         con.Close()
 
     End Sub
@@ -956,10 +990,10 @@ Public Class ItmeEmpInfo
         cmd.Parameters.Add("oldEMobile", OleDbType.VarChar, 50, "Mobile")
         cmd.Parameters(2).SourceVersion = DataRowVersion.Original
 
-        cmd.Parameters.Add("oldEAddress", OleDbType.VarChar, 50, "Address")
+        cmd.Parameters.Add("oldEAddress", OleDbType.VarChar, 80, "Address")
         cmd.Parameters(3).SourceVersion = DataRowVersion.Original
 
-        cmd.Parameters.Add("oldESalary", OleDbType.Integer, 20000, "Salary")
+        cmd.Parameters.Add("oldESalary", OleDbType.Currency, 10, "Salary")
         cmd.Parameters(4).SourceVersion = DataRowVersion.Original
 
         cmd.Parameters.Add("oldEJoinDate", OleDbType.Date, 8, "JoinDate")
@@ -970,7 +1004,13 @@ Public Class ItmeEmpInfo
         da.DeleteCommand = cmd
         tableEmp = DataGrid2.DataSource
         con.Open()
-        da.Update(tableEmp)
+        Try
+            da.Update(tableEmp)
+        Catch ex As OleDbException
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "General Error")
+        End Try
         con.Close()
 
     End Sub

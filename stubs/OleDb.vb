@@ -5,7 +5,6 @@
 Namespace Global.System.Data.OleDb
 
     Public Enum OleDbType
-        [Integer] = 3
         Currency = 6
         [Date] = 7
         VarChar = 200
@@ -89,10 +88,10 @@ Namespace Global.System.Data.OleDb
                     Return Convert.ToDecimal(value)
                 Case OleDbType.Date
                     Return Convert.ToDateTime(value)
-                Case OleDbType.Integer
-                    Return Convert.ToInt32(value)
                 Case Else
-                    Return CType(value, Byte())
+                    Dim bytes As Byte() = CType(value, Byte())
+                    If Size > 0 AndAlso bytes.Length > Size Then ReDim Preserve bytes(Size - 1)
+                    Return bytes
             End Select
         End Function
     End Class
@@ -236,7 +235,8 @@ Namespace Global.System.Data.OleDb
 
         ''' <summary>
         ''' Sends Added rows through InsertCommand, Modified through UpdateCommand and Deleted through
-        ''' DeleteCommand, then accepts them. A row whose command is not set stays pending.
+        ''' DeleteCommand, then accepts them. A row whose command is not set stays pending; a command that
+        ''' changes no stored row stops the update with a concurrency error.
         ''' </summary>
         Public Function Update(ByVal table As DataTable) As Integer
             Dim sent As Integer = 0
@@ -248,7 +248,8 @@ Namespace Global.System.Data.OleDb
                     Case DataRowState.Deleted : command = DeleteCommand
                 End Select
                 If command IsNot Nothing Then
-                    command.Execute(row)
+                    If command.Execute(row) = 0 Then Throw New DBConcurrencyException( _
+                        "Concurrency violation: the command affected 0 of the expected 1 records.")
                     row.AcceptChanges()
                     sent += 1
                 End If

@@ -1,12 +1,13 @@
 Public Class EmployeeTests
     ''' <summary>Fills the employee fields and clicks SAVE.</summary>
-    Friend Shared Sub Save(ByVal bench As Bench, ByVal id As String, ByVal name As String, Optional ByVal salary As String = "2500")
+    Friend Shared Sub Save(ByVal bench As Bench, ByVal id As String, ByVal name As String, Optional ByVal salary As String = "2500", _
+                            Optional ByVal joinDate As String = "2020-01-05")
         bench.Form.combEmployeeID.Text = id
         bench.Form.txtEmployeeName.Text = name
         bench.Form.txtMobile.Text = "07700900123"
         bench.Form.txtAddress.Text = "1 High Street"
         bench.Form.txtSalary.Text = salary
-        bench.Form.txtJoinDate.Text = "2020-01-05"
+        bench.Form.txtJoinDate.Text = joinDate
         bench.Form.butEmpSave.PerformClick()
     End Sub
 
@@ -34,16 +35,18 @@ Public Class EmployeeTests
             Save(bench, " ", "Ann Lee")
             Save(bench, "E1", "")
             Save(bench, "E1", "Ann Lee", "much")
+            Save(bench, "E1", "Ann Lee", joinDate:="")
+            Save(bench, "E1", "Ann Lee", joinDate:="someday")
             Assert.Equal({"DraleTia: Enter EmployeeID", "DraleTia: Enter EmployeeName"}, bench.Boxes.Take(2))
-            Assert.StartsWith("General Error: ", bench.Boxes(2))
+            Assert.All(bench.Boxes.Skip(2), Sub(box) Assert.StartsWith("General Error: ", box))
             Assert.Empty(bench.Query("SELECT * FROM Employee"))
 
             Save(bench, "E1", "Ann Lee")
             Save(bench, "E1", "Bob Hart")
             bench.Form.combEmployeeID.Items.Add("E1")
             Save(bench, " E1 ", "Cy Moss")
-            Assert.StartsWith("OleDB Error: ", bench.Boxes(4))
-            Assert.Equal("DraleTia: EmployeeID Already Exist. Type New ItemCode", bench.Boxes(5))
+            Assert.StartsWith("OleDB Error: ", bench.Boxes(6))
+            Assert.Equal("DraleTia: EmployeeID Already Exist. Type New ItemCode", bench.Boxes(7))
             Assert.Equal("Ann Lee", bench.Query("SELECT EmployeeName FROM Employee").Single()(0))
         End Using
     End Sub
@@ -67,7 +70,7 @@ Public Class EmployeeTests
             bench.Form.butCombELoad.PerformClick()
             bench.Form.combEmployeeID.SelectedIndex = 0
 
-            Assert.Equal({"E1", "Ann Lee", "07700900123", "1 High Street", "2502"}, Fields(bench.Form).Take(5))
+            Assert.Equal({"E1", "Ann Lee", "07700900123", "1 High Street", "2501.5"}, Fields(bench.Form).Take(5))
             Assert.Equal(#1/5/2020#, Date.Parse(bench.Form.txtJoinDate.Text))
             Assert.Equal({False, True, True}, {bench.Form.butEmpSave.Enabled, bench.Form.butEmpUpdate.Enabled, bench.Form.butEmpRemove.Enabled})
 
@@ -96,6 +99,24 @@ Public Class EmployeeTests
             Assert.Equal("DraleTia: Remove Successfull", bench.Boxes.Last())
             Assert.Equal("E2", bench.Query("SELECT EmployeeID FROM Employee").Single()(0))
             Assert.All(Fields(bench.Form), Sub(field) Assert.Equal("", field))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingAnEmployeeWithEmptyValuesAndRemovingItShowErrorBoxes()
+        Using bench As New Bench()
+            bench.Form.butGridEmpLoad.PerformClick()
+            CType(bench.Form.DataGrid2.DataSource, DataTable).Rows.Add("E1", "Ann Lee")
+            bench.Form.butGridEmpSave.PerformClick()
+            bench.Form.butCombELoad.PerformClick()
+            bench.Form.combEmployeeID.SelectedIndex = 0
+
+            Assert.StartsWith("General Error: ", bench.Boxes.Single())
+            Assert.Equal({"E1", "Ann Lee"}, Fields(bench.Form).Take(2))
+            Assert.True(bench.Form.butEmpRemove.Enabled)
+
+            bench.Form.butEmpRemove.PerformClick()
+            Assert.StartsWith("General Error: ", bench.Boxes.Last())
         End Using
     End Sub
 

@@ -46,6 +46,10 @@ Public Class GridTests
             table.Rows(1).Delete()
             bench.Form.butGridRemove.PerformClick()
             Assert.Equal({"I1", "I3"}, Column(bench, "SELECT ItemCode FROM Item ORDER BY ItemCode"))
+
+            table.Rows.Add("I1", "Milk", 4D)
+            bench.Form.butGridSave.PerformClick()
+            Assert.StartsWith("OleDB Error: ", bench.Boxes.Last())
         End Using
     End Sub
 
@@ -67,11 +71,13 @@ Public Class GridTests
             bench.Form.butGridEmpSave.PerformClick()
             Assert.Equal({"E1", "E2", "E3"}, Column(bench, "SELECT EmployeeID FROM Employee ORDER BY EmployeeID"))
 
+            Dim longAddress As String = "Flat 12, The Old Mill House, 34 Long Lane, Little Hampton, AB1 2CD"
             table.Rows(0)("Address") = "2 Low Road"
-            table.Rows(1)("Salary") = 2600D
+            table.Rows(1)("Address") = longAddress
+            table.Rows(1)("Salary") = 2600.5D
             bench.Form.butGridEmpUpdate.PerformClick()
-            Assert.Equal({"2 Low Road", "1 High Street", "3 Mill Lane"}, Column(bench, "SELECT Address FROM Employee ORDER BY EmployeeID"))
-            Assert.Equal({"2500", "2600", "2100"}, Column(bench, "SELECT Salary FROM Employee ORDER BY EmployeeID"))
+            Assert.Equal({"2 Low Road", longAddress, "3 Mill Lane"}, Column(bench, "SELECT Address FROM Employee ORDER BY EmployeeID"))
+            Assert.Equal({"2500", "2600.5", "2100"}, Column(bench, "SELECT Salary FROM Employee ORDER BY EmployeeID"))
 
             table.Rows(1).Delete()
             bench.Form.butGridEmpRemove.PerformClick()

@@ -78,7 +78,7 @@ Public Class ItemTests
             bench.Form.combItemCode.SelectedIndex = 0
 
             Assert.Equal("Tea", bench.Form.txtItemName.Text)
-            Assert.Equal("12", bench.Form.txtSellPrice.Text)
+            Assert.Equal("12.5", bench.Form.txtSellPrice.Text)
             Assert.Equal(New Size(8, 6), bench.Form.PictureBox1.Image.Size)
             Assert.Equal({False, True, True}, {bench.Form.butAdd.Enabled, bench.Form.butUpdate.Enabled, bench.Form.butRemove.Enabled})
 
@@ -106,6 +106,7 @@ Public Class ItemTests
             Assert.Equal("DraleTia: Remove Successfull", bench.Boxes.Last())
             Assert.Equal("I2", bench.Query("SELECT ItemCode FROM Item").Single()(0))
             Assert.Equal({"", "", ""}, {bench.Form.combItemCode.Text, bench.Form.txtItemName.Text, bench.Form.txtSellPrice.Text})
+            Assert.Null(bench.Form.PictureBox1.Image)
         End Using
     End Sub
 
@@ -128,9 +129,11 @@ Public Class ItemTests
             bench.Form.combItemCode.Text = "I1"
             bench.Form.txtItemName.Text = "Tea"
             bench.Form.txtSellPrice.Text = "1"
+            bench.Form.PictureBox1.Image = New Bitmap(8, 6)
             bench.Form.butCII.PerformClick()
 
             Assert.Equal({"", "", ""}, {bench.Form.combItemCode.Text, bench.Form.txtItemName.Text, bench.Form.txtSellPrice.Text})
+            Assert.Null(bench.Form.PictureBox1.Image)
         End Using
     End Sub
 End Class
