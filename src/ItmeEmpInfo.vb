@@ -239,12 +239,10 @@ Public Class ItmeEmpInfo
             If dr.Read Then
                 ' The reader ordinals follow the SELECT list order. If the SELECT changes, the
                 ' GetX indexes must change with it.
-                Dim strIName As String = dr.GetString(1)
-                txtItemName.Text = strIName
+                txtItemName.Text = dr.GetString(1)
 
                 ' The price is shown as stored, cents included, so Update writes it back unchanged.
-                Dim intSPrice As Decimal = dr.GetDecimal(2)
-                txtSellPrice.Text = intSPrice
+                txtSellPrice.Text = dr.GetDecimal(2)
 
                 ' pictureBox Code here
                 Dim lngImageLength As Long
@@ -689,21 +687,16 @@ Public Class ItmeEmpInfo
             If dr.Read Then
                 ' Ordinals 1 to 5 follow the SELECT list order: name, mobile, address, salary, join
                 ' date.
-                Dim strEName As String = dr.GetString(1)
-                txtEmployeeName.Text = strEName
+                txtEmployeeName.Text = dr.GetString(1)
 
-                Dim strEMobile As String = dr.GetString(2)
-                txtMobile.Text = strEMobile
+                txtMobile.Text = dr.GetString(2)
 
-                Dim strEAddress As String = dr.GetString(3)
-                txtAddress.Text = strEAddress
+                txtAddress.Text = dr.GetString(3)
 
                 ' The salary is shown as stored, cents included, as the item price is.
-                Dim intESalary As Decimal = dr.GetValue(4)
-                txtSalary.Text = intESalary
+                txtSalary.Text = dr.GetDecimal(4)
 
-                Dim strEJoinDate As Date = dr.GetDateTime(5)
-                txtJoinDate.Text = strEJoinDate
+                txtJoinDate.Text = dr.GetDateTime(5)
             End If
         Catch ex As OleDbException
             MsgBox(ex.Message, MsgBoxStyle.Critical, "OleDB Error")
