@@ -155,8 +155,8 @@ Public Class ItmeEmpInfo
     Private Sub createViewsItem()
 
         ' An Added-only view shows just rows typed in since the table was created, so the grid
-        ' starts empty. The shared dv field is reassigned for employees at 169, so only DataGrid1
-        ' keeps this item view.
+        ' starts empty. The shared dv field is reassigned for employees in createViewsEmp, so only
+        ' DataGrid1 keeps this item view.
         dv = New DataView(tableItem, Nothing, Nothing, DataViewRowState.Added)
         Me.DataGrid1.DataSource = dv
 
