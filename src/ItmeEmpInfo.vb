@@ -1021,7 +1021,7 @@ Public Class ItmeEmpInfo
     End Sub
 
     Private Sub butCEI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCEI.Click
-        ClearEmpInfo(tableItem)
+        ClearEmpInfo(tableEmp)
     End Sub
 
     Private Sub combEmployeeID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles combEmployeeID.TextChanged
